@@ -1,0 +1,20 @@
+Imports RichTextBoxPrintCtrl
+Imports System.Xml.Serialization
+Module Module1
+    ''' <summary>
+    ''' Serialized to FileConfg as the whole settings file; Number 0 is docomo, 1 is au.
+    ''' </summary>
+    Public Structure Settings
+        Public Number As Integer
+
+    End Structure
+
+    Public strfile As String = "C:\Keitaimailkousin_ver1.1.txt"
+    Public strpass As String = "YOUR_PASSWORD"
+    Public AppSettings As New Settings()
+    Public dt2 As DateTime
+    Public FileConfg As String
+    Public flagpw As Boolean
+
+
+End Module
