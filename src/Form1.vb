@@ -278,9 +278,9 @@ err:
         Dim fpaths As String() = System.IO.Directory.GetFiles(sourDirectory)
         Dim sourPath As String
 
-        '入力ディレクトリの末尾に\がない場合は追加
+        '入力ディレクトリの末尾に区切り文字（Windowsでは\）がない場合は追加
         sourPath = sourDirectory
-        If sourPath.EndsWith("\") = False Then sourPath += "\"
+        If sourPath.EndsWith(IO.Path.DirectorySeparatorChar) = False Then sourPath += IO.Path.DirectorySeparatorChar
 
         For Each fpath In fpaths
 

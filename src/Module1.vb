@@ -11,7 +11,7 @@ Module Module1
 
     Public strfile As String = "C:\Keitaimailkousin_ver1.1.txt"
     Public strpass As String = "YOUR_PASSWORD"
-    Public AppSettings As New Settings()
+    Public AppSettings As New Global.携帯メール交信記録.Settings()
     Public dt2 As DateTime
     Public FileConfg As String
     Public flagpw As Boolean
