@@ -6,21 +6,26 @@ Public Class MailTests
     Private ReadOnly second As String = Path.Combine(folder, "c.VMG")
     Private ReadOnly sent As String = Path.Combine(folder, "sub", "b.VMG")
 
-    ' Two partners, a sent mail in a subfolder, and a file with another extension.
+    ' Two partners, a sent mail in a subfolder (listed last, dated between the others), and a file
+    ' with another extension.
     Public Sub New()
         WriteMail(first, "Mon, 11 Feb 2008 10:20:30 +0900", "partner1@example.com", "first", Own)
-        WriteMail(second, "Tue, 12 Feb 2008 08:00:00 +0900", "partner2@example.com", "third", Own)
-        WriteMail(sent, "Wed, 13 Feb 2008 09:00:00 +0900", Own, "second", "partner2@example.com")
+        WriteMail(second, "Wed, 13 Feb 2008 09:00:00 +0900", "partner2@example.com", "third", Own)
+        WriteMail(sent, "Tue, 12 Feb 2008 08:00:00 +0900", Own, "second", "partner2@example.com")
         WriteMail(Path.Combine(folder, "d.txt"), "Tue, 12 Feb 2008 08:00:00 +0900", "partner3@example.com", "fourth", Own)
     End Sub
 
-    ' What Button1 does once the folder dialog has answered.
+    ' What Button1 does once the folder dialog has answered; returns the captions of its messages.
+    Private Function Read(ByVal f As Form1) As List(Of String)
+        Return Messages(DialogResult.OK, Sub()
+                                             CallPrivate(f, "GetAllFiles", folder)
+                                             CallPrivate(f, "Yomitori")
+                                         End Sub)
+    End Function
+
     Private Function ReadFolder() As Form1
         Dim f As Form1 = ShownForm1(Own)
-        Assert.Empty(Messages(DialogResult.OK, Sub()
-                                                  CallPrivate(f, "GetAllFiles", folder)
-                                                  CallPrivate(f, "Yomitori")
-                                              End Sub))
+        Assert.Empty(Read(f))
         Return f
     End Function
 
@@ -65,7 +70,7 @@ Public Class MailTests
         f.DateTimePicker1.Value = #2/11/2008 12:00:00 PM#
         f.DateTimePicker2.Value = #2/14/2008#
         f.Button4.PerformClick()
-        Assert.Equal({second, sent}, Items(f.ListBox1))
+        Assert.Equal({sent, second}, Items(f.ListBox1))
         Assert.Equal(CStr(#2/12/2008 8:00:00 AM#), f.Label5.Text)
     End Sub
 
@@ -84,11 +89,7 @@ Public Class MailTests
     Public Sub AMailWithNoPartnerStopsTheReadWithItsMessage()
         WriteMail(sent, "Wed, 13 Feb 2008 09:00:00 +0900", Own, "second", "")
         Dim f As Form1 = ShownForm1(Own)
-        Dim captions As List(Of String) = Messages(DialogResult.OK, Sub()
-                                                                         CallPrivate(f, "GetAllFiles", folder)
-                                                                         CallPrivate(f, "Yomitori")
-                                                                     End Sub)
-        Assert.Equal({"中断"}, captions)
+        Assert.Equal({"中断"}, Read(f))
         Assert.Equal("", f.Label5.Text)
     End Sub
 
@@ -101,8 +102,8 @@ Public Class MailTests
         Dim record As Form3 = Application.OpenForms.OfType(Of Form3)().Single()
         Dim expected As New Dictionary(Of String, String()) From {
             {first, {"Aite", "11 Feb 2008 10:20:30", "first"}},
-            {second, {"Aite", "12 Feb 2008 08:00:00", "third"}},
-            {sent, {"Jibun", "13 Feb 2008 09:00:00", "second"}}}
+            {second, {"Aite", "13 Feb 2008 09:00:00", "third"}},
+            {sent, {"Jibun", "12 Feb 2008 08:00:00", "second"}}}
         Dim text As String = record.RichTextBoxPrintCtrl1.Text
         Dim position As Integer = 0
         For Each name As String In Items(f.ListBox1)
