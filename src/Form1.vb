@@ -335,7 +335,8 @@ err:
                         If message1 = vbYes Then
                             ListBox1.Items.Remove(ListBox1.SelectedItem)
                         End If
-                        ' Re-reads even when No is chosen.
+                        ' Re-reads even when No is chosen; the address list is rebuilt from the remaining files.
+                        ListBox2.Items.Clear()
                         Call Yomitori()
 
                     End If

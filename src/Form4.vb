@@ -39,12 +39,15 @@ Public Class Form4
         'ファイルを開く
         Dim fs As New FileStream(FileConfg, FileMode.Open)
 
-        'XMLファイルから読み込み、逆シリアル化する
-        AppSettings = _
-            CType(serializer.Deserialize(fs), Settings)
-
-        'ファイルを閉じる
-        fs.Close()
+        Try
+            'XMLファイルから読み込み、逆シリアル化する
+            ' Only the carrier is taken, so an address or extension typed since the last save is kept.
+            AppSettings.Number = _
+                CType(serializer.Deserialize(fs), Settings).Number
+        Finally
+            'ファイルを閉じる
+            fs.Close()
+        End Try
 
         ' Any Number other than 0 or 1 leaves docomo checked by default and the stored value
         ' untouched.

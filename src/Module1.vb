@@ -2,7 +2,7 @@ Imports RichTextBoxPrintCtrl
 Imports System.Xml.Serialization
 Module Module1
     ''' <summary>
-    ''' Serialized to FileConfg as the whole settings file; Number 0 is docomo, 1 is au.
+    ''' Number 0 is docomo, 1 is au. FileConfg holds the Settings class that AppSettings below is, not this structure.
     ''' </summary>
     Public Structure Settings
         Public Number As Integer

@@ -75,13 +75,14 @@ Public Class MailTests
     End Sub
 
     <Fact>
-    Public Sub RightClickDeleteRemovesTheFileAndRereadsThePeriod()
+    Public Sub RightClickDeleteRemovesTheFileAndRereadsPartnersAndPeriod()
         Dim f As Form1 = ReadFolder()
         f.ListBox1.SelectedItem = first
         Dim captions As List(Of String) = Messages(DialogResult.Yes, Sub() CallPrivate(f.ListBox1, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)))
         Assert.Equal({"メール詳細確認"}, captions)
         Assert.DoesNotContain(first, Items(f.ListBox1))
         Assert.Equal(2, f.ListBox1.Items.Count)
+        Assert.Equal({"partner2@example.com"}, Items(f.ListBox2))
         Assert.Equal(CStr(#2/12/2008 8:00:00 AM#), f.Label5.Text)
     End Sub
 

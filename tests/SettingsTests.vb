@@ -27,9 +27,13 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub ClosingTheMainWindowStoresAddressAndExtension()
+    Public Sub ClosingTheMainWindowStoresAddressAndExtensionTypedBeforeTheSettingsDialog()
+        File.WriteAllText(FileConfg, "<Settings><Number>0</Number></Settings>")
         Dim f As Form1 = ShownForm1("me@example.jp")
         f.TextBox1.Text = "vmg"
+        Dim dialog As New Form4
+        dialog.Show()
+        dialog.Close()
         f.Close()
         Assert.Equal("me@example.jp", Stored().MyAddress)
         Assert.Equal("vmg", Stored().Kakutyo)
