@@ -286,7 +286,7 @@ err:
 
             Dim str As String
             Dim iPos As Integer
-            Dim ekiten As String
+            Dim kakutyo As String
 
             str = sourPath + System.IO.Path.GetFileName(fpath)
 
@@ -294,10 +294,10 @@ err:
             iPos = str.LastIndexOf(".")
             ' With no dot in the path, iPos is -1 and the whole path is compared. The extension
             ' must match the text exactly.
-            ekiten = str.Substring(iPos + 1)
+            kakutyo = str.Substring(iPos + 1)
 
 
-            Select Case ekiten
+            Select Case kakutyo
                 Case TextBox1.Text
                     ListBox1.Items.Add(sourPath + System.IO.Path.GetFileName(fpath))
 
